@@ -45,9 +45,10 @@ Public Class Alarm
 
     ''' <summary>
     ''' Hides the tray icon first so it does not stay in the tray after the program ends. Each
-    ''' setting saved here must stay paired with its load in Alarm_Load.
+    ''' setting saved here must stay paired with its load in Alarm_Load. It runs on FormClosing,
+    ''' which every way out raises: under Mono, Application.Exit raises no FormClosed.
     ''' </summary>
-    Private Sub Alarm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Alarm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Hides the tray icon showing
         trayIcon.Visible = False
 

@@ -1,0 +1,3 @@
+Public Class Snooze
+    'Sets the snooze length in minutes (NumericUpDown1), which the alert's Snooze reads.
+End Class

@@ -1,0 +1,223 @@
+Public Class AlarmTests
+    Private Shared ReadOnly AudioFile As String = IO.Path.GetFullPath("C:/Program Files/DaltaTra/alarm.wav")
+
+    Private Shared Sub SetAlarm(hour As Integer, min As Integer, sec As Integer, day As String)
+        With App.Forms.Alarm
+            .numHour.Value = hour : .numMin.Value = min : .numSec.Value = sec : .cmdDay.Text = day
+            .btnSet.PerformClick()
+        End With
+    End Sub
+
+    Private Shared Function Armed() As Boolean
+        With App.Forms.Alarm
+            Assert.Equal(.btnSet.Visible, Not .btnOff.Visible)
+            Return .btnOff.Visible AndAlso .lblState.Text.StartsWith("Alarm on : [")
+        End With
+    End Function
+
+    <Theory>
+    <InlineData(7, 5, 3, "AM", "7:05:03 AM")>
+    <InlineData(7, 12, 3, "PM", "7:12:03 PM")>
+    <InlineData(12, 5, 30, "AM", "12:05:30 AM")>
+    <InlineData(10, 45, 30, "PM", "10:45:30 PM")>
+    Public Sub SetAlarm_LabelPadsMinutesAndSecondsNotTheHour(hour As Integer, min As Integer, sec As Integer, day As String, shown As String)
+        Using p As New Program()
+            p.Run(Sub()
+                      SetAlarm(hour, min, sec, day)
+                      Assert.True(Armed())
+                      Assert.Equal("Alarm on : [" & shown & "]", App.Forms.Alarm.lblState.Text)
+                  End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SetAlarm_FillsEmptiedBoxesBeforeReadingTheTime()
+        Using p As New Program()
+            p.Run(Sub()
+                      With App.Forms.Alarm
+                          .numHour.Value = 7 : .numMin.Value = 5 : .numSec.Value = 3 : .cmdDay.Text = "AM"
+                          Program.Empty(.numHour) : Program.Empty(.numMin) : Program.Empty(.numSec)
+                          .btnSet.PerformClick()
+                          Assert.Equal("Alarm on : [1:00:00 AM]", .lblState.Text)
+                      End With
+                  End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OffAlarm_OrAnyChangeOrClickOfTheTime_Disarms()
+        Using p As New Program()
+            p.Run(Sub()
+                      With App.Forms.Alarm
+                          Dim ways As New Dictionary(Of String, Action) From {
+                              {"Off Alarm", Sub() .btnOff.PerformClick()},
+                              {"hour", Sub() .numHour.Value = 8}, {"minute", Sub() .numMin.Value = 6},
+                              {"second", Sub() .numSec.Value = 4}, {"AM/PM", Sub() .cmdDay.SelectedIndex = 1 - .cmdDay.SelectedIndex},
+                              {"hour click", Sub() Program.Raise(.numHour, "OnClick", EventArgs.Empty)},
+                              {"minute click", Sub() Program.Raise(.numMin, "OnClick", EventArgs.Empty)},
+                              {"second click", Sub() Program.Raise(.numSec, "OnClick", EventArgs.Empty)}}
+                          For Each way In ways
+                              SetAlarm(7, 5, 3, "AM")
+                              Assert.True(Armed())
+                              way.Value.Invoke()
+                              Assert.False(Armed(), way.Key)
+                              Assert.Equal("Alarm not activated...", .lblState.Text)
+                          Next
+                      End With
+                  End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub QuickWake_ArmsAtNowPlusTheItemsMinutes()
+        Using p As New Program()
+            p.Run(Sub()
+                      With App.Forms.Alarm
+                          Dim items = { .WakeUpIn5MinsToolStripMenuItem, .WakeUpIn5MinsToolStripMenuItem1, .WakeUpIn5MinsToolStripMenuItem2, .WakeUpIn5MinsToolStripMenuItem3}
+                          For i = 0 To 3
+                              .btnOff.PerformClick()
+                              Dim before = TimeOfDay
+                              items(i).PerformClick()
+                              Assert.True(Armed())
+                              Dim armedAt = Date.Parse(.lblState.Text.Substring(12).TrimEnd("]"c)).TimeOfDay
+                              Assert.InRange(armedAt, before.AddMinutes(5 * (i + 1)).TimeOfDay, TimeOfDay.AddMinutes(5 * (i + 1)).TimeOfDay)
+                          Next
+                      End With
+                  End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>Jobs 5 and 7: the alert opens at the armed second with the Preferences message and the
+    ''' built-in sound; its Close closes it and leaves the program running.</summary>
+    <Fact>
+    Public Sub Alarm_GoesOffAtTheArmedSecond_CloseLeavesTheProgramRunning()
+        Using p As New Program()
+            Dim font As New Font(FontFamily.GenericMonospace, 14)
+            p.Run(Sub()
+                      With App.Forms.Preferences
+                          .txtMessage.Text = "Wake up" : .txtMessage.Font = font : .txtMessage.ForeColor = Color.Lime : .rdAlarm.Checked = True
+                      End With
+                      App.Forms.Alarm.CloseAfterAlarmToolStripMenuItem.Checked = False
+                      Dim at = Now.AddSeconds(2)
+                      SetAlarm(If(at.Hour Mod 12 = 0, 12, at.Hour Mod 12), at.Minute, at.Second, If(at.Hour < 12, "AM", "PM"))
+                  End Sub)
+            Dim notify = CType(Program.WaitFor(Function() Program.OpenForm("Notify"), 4), DaltaTra.Notify)
+            p.Run(Sub()
+                      Assert.Same(notify, App.Forms.Notify)
+                      Assert.Equal("Wake up", notify.Label1.Text)
+                      Assert.Equal(font.Size, notify.Label1.Font.Size)
+                      Assert.Equal(Color.Lime, notify.Label1.ForeColor)
+                      notify.btnClose.PerformClick()
+                  End Sub)
+            Assert.False(p.Run(Function() notify.Visible))
+            Assert.True(p.Run(Function() App.Forms.Alarm.Visible))
+        End Using
+    End Sub
+
+    ''' <summary>Jobs 5 and 6: the alert plays the chosen audio file; Snooze re-arms at now plus the snooze
+    ''' minutes, stops the sound and closes the alert.</summary>
+    <Fact>
+    Public Sub Alert_PlaysTheAudioFile_SnoozeReArmsStopsAndCloses()
+        Using p As New Program()
+            p.Run(Sub()
+                      With App.Forms.Preferences
+                          .rdWav.Checked = True : .OpenFileDialog.FileName = AudioFile
+                      End With
+                      App.Forms.Notify.Show()
+                      Assert.Equal(AudioFile, App.Forms.Preferences.MediaPlayer.URL)
+                      Dim before = TimeOfDay
+                      App.Forms.Notify.btnSnooze.PerformClick()
+                      Dim armedAt = Date.Parse(App.Forms.Alarm.lblState.Text.Substring(12).TrimEnd("]"c)).TimeOfDay
+                      Assert.InRange(armedAt, before.AddMinutes(5).TimeOfDay, TimeOfDay.AddMinutes(5).TimeOfDay)
+                      Assert.Equal("", App.Forms.Preferences.MediaPlayer.URL)
+                      Assert.Null(Program.OpenForm("Notify"))
+                  End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AlertClose_WithCloseAfterAlarmChecked_EndsTheProgram()
+        Using p As New Program()
+            p.Run(Sub()
+                      App.Forms.Alarm.CloseAfterAlarmToolStripMenuItem.Checked = True
+                      App.Forms.Notify.Show()
+                      App.Forms.Notify.btnClose.PerformClick()
+                  End Sub)
+            Assert.True(p.Ended())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CloseAfterAlarm_AsksYesOrNo_AndChecksTheItemAccordingly()
+        Using p As New Program()
+            For Each answer In {"Yes", "No"}
+                p.Post(Sub() App.Forms.Alarm.CloseAfterAlarmToolStripMenuItem.PerformClick())
+                Assert.Equal("Program will be closed after the alarm ", p.Answer("Program close", answer))
+                Assert.Equal(answer = "Yes", p.Run(Function() App.Forms.Alarm.CloseAfterAlarmToolStripMenuItem.Checked))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Skins_SetTheirBackground_AndCheckExactlyTheChosenItem()
+        Using p As New Program()
+            p.Run(Sub()
+                      With App.Forms.Alarm
+                          Dim skins = { .DefaultToolStripMenuItem, .BlueToolStripMenuItem, .RedToolStripMenuItem, .GreenToolStripMenuItem,
+                                        .PurpleToolStripMenuItem, .PinkToolStripMenuItem, .OrangeToolStripMenuItem}
+                          Dim colours = {Color.Black, Color.Blue, Color.Red, Color.Green, Color.Purple, Color.Pink, Color.Orange}
+                          Assert.Equal({skins(0)}, skins.Where(Function(s) s.Checked))
+                          For Each i In {1, 2, 3, 4, 5, 6, 0}
+                              skins(i).PerformClick()
+                              Assert.Equal(colours(i).ToArgb(), CType(.BackgroundImage, Bitmap).GetPixel(5, 5).ToArgb())
+                              Assert.Equal({skins(i)}, skins.Where(Function(s) s.Checked))
+                          Next
+                      End With
+                  End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>Minimised, the window leaves the taskbar for the tray icon of the alarm's state; a
+    ''' double-click on that icon restores it.</summary>
+    <Fact>
+    Public Sub Minimise_LeavesTheTrayIconOfTheAlarmsState_DoubleClickRestores()
+        Using p As New Program()
+            For Each alarmOn In {False, True}
+                Dim seen As String = Nothing
+                p.Run(Sub()
+                          With App.Forms.Alarm
+                              If alarmOn Then SetAlarm(7, 5, 3, "AM") Else .btnOff.PerformClick()
+                              AddHandler .SizeChanged, Sub() If seen Is Nothing Then seen = $"{ .ShowInTaskbar} { .trayIcon.Visible} { .trayIcon2.Visible}"
+                              .WindowState = FormWindowState.Minimized
+                          End With
+                      End Sub)
+                Program.WaitFor(Function() seen IsNot Nothing)
+                Assert.Equal(If(alarmOn, "False True False", "False False True"), seen)
+                Threading.Thread.Sleep(500)
+                p.Run(Sub()
+                          With App.Forms.Alarm
+                              Dim icon = If(alarmOn, .trayIcon, .trayIcon2)
+                              Program.Raise(icon, "OnDoubleClick", EventArgs.Empty)
+                              Program.Raise(icon, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+                              Assert.Equal("True False", $"{ .trayIcon.Visible} { .trayIcon2.Visible}")
+                          End With
+                      End Sub)
+                Program.WaitFor(Function() p.Run(Function() App.Forms.Alarm.WindowState = FormWindowState.Normal))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub About_OpensFromTheFileMenuAndTheTrayMenu()
+        Using p As New Program()
+            p.Run(Sub()
+                      For Each item In {App.Forms.Alarm.QuitToolStripMenuItem, App.Forms.Alarm.AboutToolStripMenuItem}
+                          item.PerformClick()
+                          Dim about = Program.OpenForm("About")
+                          Assert.True(about.Visible)
+                          about.Close()
+                      Next
+                  End Sub)
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,92 @@
+Public Class PreferencesTests
+    Private Shared ReadOnly AudioFile As String = IO.Path.GetFullPath("C:/Program Files/DaltaTra/alarm.wav")
+
+    ''' <summary>Opens Preferences from the Options menu, as a fresh install has it: no audio file chosen.</summary>
+    Private Shared Function OpenPreferences() As Program
+        Dim p As New Program()
+        p.Run(Sub()
+                  With App.Forms.Preferences
+                      .lblFilename.Text = "Audio File Name" : .OpenFileDialog.FileName = "" : .rdAlarm.Checked = True
+                  End With
+              End Sub)
+        p.Post(Sub() App.Forms.Alarm.PreferencesToolStripMenuItem1.PerformClick())
+        Program.WaitFor(Function() p.Run(Function() App.Forms.Preferences.Visible))
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub AudioFile_BrowsePicksAndPlaysIt_StopStops_PlayPlaysAgain()
+        Using p = OpenPreferences()
+            p.Post(Sub() App.Forms.Preferences.btnBrowse.PerformClick())
+            p.AnswerFile(AudioFile)
+            p.Run(Sub()
+                      With App.Forms.Preferences
+                          Assert.True(.rdWav.Checked)
+                          Assert.Equal(AudioFile, .lblFilename.Text)
+                          Assert.Equal(AudioFile, .MediaPlayer.URL)
+                          .btnStop.PerformClick()
+                          Assert.Equal("", .MediaPlayer.URL)
+                          .btnPlay.PerformClick()
+                          Assert.Equal(AudioFile, .MediaPlayer.URL)
+                      End With
+                  End Sub)
+            p.Answer("Preferences", "OK")
+            Assert.Equal("", p.Run(Function() App.Forms.Preferences.MediaPlayer.URL))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AudioFile_NotChosen_PlaySaysSo_AndOkFallsBackToTheAlarmSound()
+        Using p = OpenPreferences()
+            p.Run(Sub() App.Forms.Preferences.rdWav.Checked = True)
+            p.Post(Sub() App.Forms.Preferences.btnPlay.PerformClick())
+            Assert.Equal("Please select an audio file before playing", p.Answer("Error", "OK"))
+            Assert.Equal("", p.Run(Function() App.Forms.Preferences.MediaPlayer.URL))
+            p.Post(Sub() App.Forms.Preferences.btnClose.PerformClick())
+            Assert.Equal("Please select an audio file", p.Answer("Error", "OK"))
+            Assert.True(p.Run(Function() App.Forms.Preferences.rdAlarm.Checked))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Message_AClickEmptiesIt_FontSetsFontAndColour_ResetEmptiesIt()
+        Using p = OpenPreferences()
+            p.Run(Sub()
+                      With App.Forms.Preferences
+                          .txtMessage.Text = "Wake up"
+                          Program.Raise(.txtMessage, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                          Assert.Equal("", .txtMessage.Text)
+                          .txtMessage.Text = "Wake up"
+                          .btnReset.PerformClick()
+                          Assert.Equal("", .txtMessage.Text)
+                          .FontDialog.Color = Color.Red
+                      End With
+                  End Sub)
+            p.Post(Sub() App.Forms.Preferences.btnFont.PerformClick())
+            p.Answer("Font", "OK")
+            p.Run(Sub()
+                      With App.Forms.Preferences
+                          Assert.Equal(Color.Red, .txtMessage.ForeColor)
+                          Assert.Equal(.FontDialog.Font, .txtMessage.Font)
+                      End With
+                  End Sub)
+            p.Answer("Preferences", "OK")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SetSnooze_SetsTheMinutesThatTheAlertsSnoozeUses()
+        Using p = OpenPreferences()
+            p.Post(Sub() App.Forms.Preferences.btnSnooze.PerformClick())
+            p.Answer("Snooze", "OK", Sub(f) CType(f, DaltaTra.Snooze).NumericUpDown1.Value = 12)
+            p.Answer("Preferences", "OK")
+            p.Run(Sub()
+                      App.Forms.Notify.Show()
+                      Dim before = TimeOfDay
+                      App.Forms.Notify.btnSnooze.PerformClick()
+                      Dim armedAt = Date.Parse(App.Forms.Alarm.lblState.Text.Substring(12).TrimEnd("]"c)).TimeOfDay
+                      Assert.InRange(armedAt, before.AddMinutes(12).TimeOfDay, TimeOfDay.AddMinutes(12).TimeOfDay)
+                  End Sub)
+        End Using
+    End Sub
+End Class

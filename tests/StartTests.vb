@@ -1,0 +1,48 @@
+Public Class StartTests
+    <Fact>
+    Public Sub Start_ClockBoxShowsTheTimeOfDayEachSecond()
+        Using p As New Program()
+            Program.WaitFor(Function() p.Run(Function() App.Forms.Alarm.TimeBox.Text <> ""))
+            Dim first = p.Run(Function() App.Forms.Alarm.TimeBox.Text)
+            Assert.InRange((Now.TimeOfDay - Date.Parse(first).TimeOfDay).TotalSeconds, 0, 2)
+            Program.WaitFor(Function() p.Run(Function() App.Forms.Alarm.TimeBox.Text) <> first, 3)
+        End Using
+    End Sub
+
+    ''' <summary>Jobs 14 then 1: what the program saves on its way out, the next start restores.</summary>
+    <Theory>
+    <InlineData("File, Exit")>
+    <InlineData("title bar")>
+    Public Sub WayOut_SavesSettings_NextStartRestoresThem(wayOut As String)
+        Dim file = IO.Path.GetFullPath("C:/Program Files/DaltaTra/alarm.wav")
+        Dim font As New Font(FontFamily.GenericSerif, 12, FontStyle.Italic)
+        Using p As New Program()
+            p.Run(Sub()
+                      With App.Forms.Alarm
+                          .numHour.Value = 7 : .numMin.Value = 5 : .numSec.Value = 3 : .cmdDay.Text = "PM"
+                      End With
+                      With App.Forms.Preferences
+                          .txtMessage.Text = wayOut : .txtMessage.ForeColor = Color.Red : .txtMessage.Font = font
+                          .rdWav.Checked = True : .OpenFileDialog.FileName = file : .lblFilename.Text = file
+                      End With
+                      If wayOut = "title bar" Then App.Forms.Alarm.Close() Else App.Forms.Alarm.ExitToolStripMenuItem.PerformClick()
+                  End Sub)
+            Assert.True(p.Ended())
+        End Using
+        DaltaTra.My.MySettings.Default.Reload()
+        Using p As New Program()
+            p.Run(Sub()
+                      With App.Forms.Alarm
+                          Assert.Equal({"7", "5", "3", "PM"}, { .numHour.Text, .numMin.Text, .numSec.Text, .cmdDay.Text})
+                      End With
+                      With App.Forms.Preferences
+                          Assert.Equal(wayOut, .txtMessage.Text)
+                          Assert.Equal(Color.Red.ToArgb(), .txtMessage.ForeColor.ToArgb())
+                          Assert.Equal({font.Size, font.Style}, { .txtMessage.Font.Size, .txtMessage.Font.Style})
+                          Assert.True(.rdWav.Checked)
+                          Assert.Equal({file, file}, { .OpenFileDialog.FileName, .lblFilename.Text})
+                      End With
+                  End Sub)
+        End Using
+    End Sub
+End Class
