@@ -1,6 +1,4 @@
 Public Class AlarmTests
-    Private Shared ReadOnly AudioFile As String = IO.Path.GetFullPath("C:/Program Files/DaltaTra/alarm.wav")
-
     Private Shared Sub SetAlarm(hour As Integer, min As Integer, sec As Integer, day As String)
         With App.Forms.Alarm
             .numHour.Value = hour : .numMin.Value = min : .numSec.Value = sec : .cmdDay.Text = day
@@ -79,8 +77,7 @@ Public Class AlarmTests
                               Dim before = TimeOfDay
                               items(i).PerformClick()
                               Assert.True(Armed())
-                              Dim armedAt = Date.Parse(.lblState.Text.Substring(12).TrimEnd("]"c)).TimeOfDay
-                              Assert.InRange(armedAt, before.AddMinutes(5 * (i + 1)).TimeOfDay, TimeOfDay.AddMinutes(5 * (i + 1)).TimeOfDay)
+                              Program.AssertArmedIn(5 * (i + 1), before)
                           Next
                       End With
                   End Sub)
@@ -121,14 +118,13 @@ Public Class AlarmTests
         Using p As New Program()
             p.Run(Sub()
                       With App.Forms.Preferences
-                          .rdWav.Checked = True : .OpenFileDialog.FileName = AudioFile
+                          .rdWav.Checked = True : .OpenFileDialog.FileName = Program.AudioFile
                       End With
                       App.Forms.Notify.Show()
-                      Assert.Equal(AudioFile, App.Forms.Preferences.MediaPlayer.URL)
+                      Assert.Equal(Program.AudioFile, App.Forms.Preferences.MediaPlayer.URL)
                       Dim before = TimeOfDay
                       App.Forms.Notify.btnSnooze.PerformClick()
-                      Dim armedAt = Date.Parse(App.Forms.Alarm.lblState.Text.Substring(12).TrimEnd("]"c)).TimeOfDay
-                      Assert.InRange(armedAt, before.AddMinutes(5).TimeOfDay, TimeOfDay.AddMinutes(5).TimeOfDay)
+                      Program.AssertArmedIn(5, before)
                       Assert.Equal("", App.Forms.Preferences.MediaPlayer.URL)
                       Assert.Null(Program.OpenForm("Notify"))
                   End Sub)

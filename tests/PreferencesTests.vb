@@ -1,6 +1,4 @@
 Public Class PreferencesTests
-    Private Shared ReadOnly AudioFile As String = IO.Path.GetFullPath("C:/Program Files/DaltaTra/alarm.wav")
-
     ''' <summary>Opens Preferences from the Options menu, as a fresh install has it: no audio file chosen.</summary>
     Private Shared Function OpenPreferences() As Program
         Dim p As New Program()
@@ -18,16 +16,16 @@ Public Class PreferencesTests
     Public Sub AudioFile_BrowsePicksAndPlaysIt_StopStops_PlayPlaysAgain()
         Using p = OpenPreferences()
             p.Post(Sub() App.Forms.Preferences.btnBrowse.PerformClick())
-            p.AnswerFile(AudioFile)
+            p.AnswerFile(Program.AudioFile)
             p.Run(Sub()
                       With App.Forms.Preferences
                           Assert.True(.rdWav.Checked)
-                          Assert.Equal(AudioFile, .lblFilename.Text)
-                          Assert.Equal(AudioFile, .MediaPlayer.URL)
+                          Assert.Equal(Program.AudioFile, .lblFilename.Text)
+                          Assert.Equal(Program.AudioFile, .MediaPlayer.URL)
                           .btnStop.PerformClick()
                           Assert.Equal("", .MediaPlayer.URL)
                           .btnPlay.PerformClick()
-                          Assert.Equal(AudioFile, .MediaPlayer.URL)
+                          Assert.Equal(Program.AudioFile, .MediaPlayer.URL)
                       End With
                   End Sub)
             p.Answer("Preferences", "OK")
@@ -35,16 +33,20 @@ Public Class PreferencesTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub AudioFile_NotChosen_PlaySaysSo_AndOkFallsBackToTheAlarmSound()
+    ''' <summary>OK, or the title bar's close, with "Audio file" and no file chosen.</summary>
+    <Theory>
+    <InlineData("OK")>
+    <InlineData("title bar")>
+    Public Sub AudioFile_NotChosen_PlaySaysSo_AndClosingFallsBackToTheAlarmSound(way As String)
         Using p = OpenPreferences()
             p.Run(Sub() App.Forms.Preferences.rdWav.Checked = True)
             p.Post(Sub() App.Forms.Preferences.btnPlay.PerformClick())
             Assert.Equal("Please select an audio file before playing", p.Answer("Error", "OK"))
             Assert.Equal("", p.Run(Function() App.Forms.Preferences.MediaPlayer.URL))
-            p.Post(Sub() App.Forms.Preferences.btnClose.PerformClick())
+            p.Post(Sub() If way = "OK" Then App.Forms.Preferences.btnClose.PerformClick() Else App.Forms.Preferences.Close())
             Assert.Equal("Please select an audio file", p.Answer("Error", "OK"))
             Assert.True(p.Run(Function() App.Forms.Preferences.rdAlarm.Checked))
+            Assert.False(p.Run(Function() App.Forms.Preferences.Visible))
         End Using
     End Sub
 
@@ -84,8 +86,7 @@ Public Class PreferencesTests
                       App.Forms.Notify.Show()
                       Dim before = TimeOfDay
                       App.Forms.Notify.btnSnooze.PerformClick()
-                      Dim armedAt = Date.Parse(App.Forms.Alarm.lblState.Text.Substring(12).TrimEnd("]"c)).TimeOfDay
-                      Assert.InRange(armedAt, before.AddMinutes(12).TimeOfDay, TimeOfDay.AddMinutes(12).TimeOfDay)
+                      Program.AssertArmedIn(12, before)
                   End Sub)
         End Using
     End Sub

@@ -8,6 +8,8 @@
 Friend Class Program
     Implements IDisposable
 
+    ''' <summary>The built-in sound's file, which the tests also choose as an audio file.</summary>
+    Public Shared ReadOnly AudioFile As String = IO.Path.GetFullPath("C:/Program Files/DaltaTra/alarm.wav")
     Private Const Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
     Private ReadOnly thread As Threading.Thread
     Private ReadOnly main As Form
@@ -69,6 +71,13 @@ Friend Class Program
     ''' <summary>Raises an event that the program handles through its protected On... method.</summary>
     Public Shared Sub Raise(target As Object, onEvent As String, e As EventArgs)
         target.GetType().GetMethod(onEvent, Flags, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>Asserts that the alarm's label arms it at the time of day plus those minutes, counted from
+    ''' a time between before and now.</summary>
+    Public Shared Sub AssertArmedIn(minutes As Integer, before As Date)
+        Dim armedAt = Date.Parse(App.Forms.Alarm.lblState.Text.Substring(12).TrimEnd("]"c)).TimeOfDay
+        Assert.InRange(armedAt, before.AddMinutes(minutes).TimeOfDay, TimeOfDay.AddMinutes(minutes).TimeOfDay)
     End Sub
 
     Public Shared Function OpenForm(name As String) As Form

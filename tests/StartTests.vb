@@ -14,7 +14,7 @@ Public Class StartTests
     <InlineData("File, Exit")>
     <InlineData("title bar")>
     Public Sub WayOut_SavesSettings_NextStartRestoresThem(wayOut As String)
-        Dim file = IO.Path.GetFullPath("C:/Program Files/DaltaTra/alarm.wav")
+        Dim file = Program.AudioFile
         Dim font As New Font(FontFamily.GenericSerif, 12, FontStyle.Italic)
         Using p As New Program()
             p.Run(Sub()
