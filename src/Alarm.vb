@@ -44,13 +44,16 @@ Public Class Alarm
     End Sub
 
     ''' <summary>
-    ''' Hides the tray icon first so it does not stay in the tray after the program ends. Each
+    ''' Hides both tray icons first so neither stays in the tray after the program ends. Each
     ''' setting saved here must stay paired with its load in Alarm_Load. It runs on FormClosing,
-    ''' which every way out raises: under Mono, Application.Exit raises no FormClosed.
+    ''' which every way out raises: under Mono, Application.Exit raises no FormClosed, and it skips
+    ''' this form while minimised (the ShowInTaskbar change drops it from Application.OpenForms), so
+    ''' the ways out open while it is minimised close this form first.
     ''' </summary>
     Private Sub Alarm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Hides the tray icon showing
         trayIcon.Visible = False
+        trayIcon2.Visible = False
 
 
         'Saves users settings for the next time they open the program
@@ -328,6 +331,7 @@ Public Class Alarm
     End Sub
 
     Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click
+        Me.Close()
         Application.Exit()
 
     End Sub

@@ -41,6 +41,7 @@ Public Class Notify
         If Alarm.CloseAfterAlarmToolStripMenuItem.Checked Then
             My.Computer.Audio.Stop()
             Preferences.MediaPlayer.close()
+            Alarm.Close()
             Application.Exit()
         Else
             My.Computer.Audio.Stop()

@@ -183,12 +183,12 @@ Public Class AlarmTests
                 p.Run(Sub()
                           With App.Forms.Alarm
                               If alarmOn Then SetAlarm(7, 5, 3, "AM") Else .btnOff.PerformClick()
-                              AddHandler .SizeChanged, Sub() If seen Is Nothing Then seen = $"{ .ShowInTaskbar} { .trayIcon.Visible} { .trayIcon2.Visible}"
-                              .WindowState = FormWindowState.Minimized
+                              AddHandler .SizeChanged, Sub() If seen Is Nothing AndAlso Not .ShowInTaskbar Then seen = $"{ .trayIcon.Visible} { .trayIcon2.Visible}"
                           End With
                       End Sub)
+                p.Minimise()
                 Program.WaitFor(Function() seen IsNot Nothing)
-                Assert.Equal(If(alarmOn, "False True False", "False False True"), seen)
+                Assert.Equal(If(alarmOn, "True False", "False True"), seen)
                 Threading.Thread.Sleep(500)
                 p.Run(Sub()
                           With App.Forms.Alarm

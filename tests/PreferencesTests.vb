@@ -5,6 +5,8 @@ Public Class PreferencesTests
         p.Run(Sub()
                   With App.Forms.Preferences
                       .lblFilename.Text = "Audio File Name" : .OpenFileDialog.FileName = "" : .rdAlarm.Checked = True
+                      ' Mono's file dialog would otherwise start in the last folder that an earlier run left in the home folder.
+                      .OpenFileDialog.InitialDirectory = IO.Path.GetDirectoryName(Program.AudioFile)
                   End With
               End Sub)
         p.Post(Sub() App.Forms.Alarm.PreferencesToolStripMenuItem1.PerformClick())
@@ -46,7 +48,7 @@ Public Class PreferencesTests
             p.Post(Sub() If way = "OK" Then App.Forms.Preferences.btnClose.PerformClick() Else App.Forms.Preferences.Close())
             Assert.Equal("Please select an audio file", p.Answer("Error", "OK"))
             Assert.True(p.Run(Function() App.Forms.Preferences.rdAlarm.Checked))
-            Assert.False(p.Run(Function() App.Forms.Preferences.Visible))
+            Program.WaitFor(Function() Not p.Run(Function() App.Forms.Preferences.Visible))
         End Using
     End Sub
 

@@ -33,6 +33,13 @@ Friend Class Program
         main.EndInvoke(main.BeginInvoke(a))
     End Sub
 
+    ''' <summary>Minimises the main window. Under Mono, a window minimised while the window manager is still
+    ''' taking it on can come back at once, with Load raised again.</summary>
+    Public Sub Minimise()
+        Threading.Thread.Sleep(1000)
+        Run(Sub() main.WindowState = FormWindowState.Minimized)
+    End Sub
+
     ''' <summary>Runs a on the program's thread without waiting: for what opens a modal dialog.</summary>
     Public Sub Post(a As Action)
         pending.Push(main.BeginInvoke(a))

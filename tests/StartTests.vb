@@ -9,10 +9,13 @@ Public Class StartTests
         End Using
     End Sub
 
-    ''' <summary>Jobs 14 then 1: what the program saves on its way out, the next start restores.</summary>
+    ''' <summary>Jobs 14 then 1: what the program saves on its way out, the next start restores; the last
+    ''' two ways out are taken while the window is minimised to the tray.</summary>
     <Theory>
     <InlineData("File, Exit")>
     <InlineData("title bar")>
+    <InlineData("tray Exit")>
+    <InlineData("alert Close")>
     Public Sub WayOut_SavesSettings_NextStartRestoresThem(wayOut As String)
         Dim file = Program.AudioFile
         Dim font As New Font(FontFamily.GenericSerif, 12, FontStyle.Italic)
@@ -25,7 +28,25 @@ Public Class StartTests
                           .txtMessage.Text = wayOut : .txtMessage.ForeColor = Color.Red : .txtMessage.Font = font
                           .rdWav.Checked = True : .OpenFileDialog.FileName = file : .lblFilename.Text = file
                       End With
-                      If wayOut = "title bar" Then App.Forms.Alarm.Close() Else App.Forms.Alarm.ExitToolStripMenuItem.PerformClick()
+                  End Sub)
+            If wayOut = "tray Exit" OrElse wayOut = "alert Close" Then
+                Dim hidden = False
+                p.Run(Sub() AddHandler App.Forms.Alarm.SizeChanged, Sub() hidden = Not App.Forms.Alarm.ShowInTaskbar)
+                p.Minimise()
+                Program.WaitFor(Function() hidden)
+            End If
+            p.Run(Sub()
+                      With App.Forms.Alarm
+                          Select Case wayOut
+                              Case "File, Exit" : .ExitToolStripMenuItem.PerformClick()
+                              Case "title bar" : .Close()
+                              Case "tray Exit" : .ExitToolStripMenuItem1.PerformClick()
+                              Case "alert Close"
+                                  .CloseAfterAlarmToolStripMenuItem.Checked = True
+                                  App.Forms.Notify.Show()
+                                  App.Forms.Notify.btnClose.PerformClick()
+                          End Select
+                      End With
                   End Sub)
             Assert.True(p.Ended())
         End Using
