@@ -163,8 +163,12 @@ Public Class Alarm
         'Explained in above event
         Me.WindowState = FormWindowState.Normal
         Me.BringToFront()
-        trayIcon.Visible = True
-        trayIcon2.Visible = False
+        ' The icons swap once the double-click has ended: an icon that comes under the mouse while
+        ' the click still holds it can crash Mono's message loop.
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             trayIcon.Visible = True
+                                             trayIcon2.Visible = False
+                                         End Sub))
     End Sub
 
     Private Sub btnSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSet.Click
@@ -317,6 +321,7 @@ Public Class Alarm
         'This is for the pop up menu on the tray icon
         'These are the same code as the main menu strip
         Me.WindowState = FormWindowState.Normal
+        Me.BringToFront()
     End Sub
 
     Private Sub PreferencesToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreferencesToolStripMenuItem2.Click

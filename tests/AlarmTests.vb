@@ -174,11 +174,13 @@ Public Class AlarmTests
     End Sub
 
     ''' <summary>Minimised, the window leaves the taskbar for the tray icon of the alarm's state; a
-    ''' double-click on that icon restores it.</summary>
+    ''' double-click on that icon, or the tray menu's Open, shows it again.</summary>
     <Fact>
-    Public Sub Minimise_LeavesTheTrayIconOfTheAlarmsState_DoubleClickRestores()
+    Public Sub Minimise_LeavesTheTrayIconOfTheAlarmsState_DoubleClickOrOpenRestores()
         Using p As New Program()
-            For Each alarmOn In {False, True}
+            ' Open comes first: under Mono, a window minimised for the first time reads WindowState Normal.
+            For Each c In {(AlarmOn:=False, Way:="Open"), (AlarmOn:=False, Way:="double-click"), (AlarmOn:=True, Way:="double-click")}
+                Dim alarmOn = c.AlarmOn
                 Dim seen As String = Nothing
                 p.Run(Sub()
                           With App.Forms.Alarm
@@ -189,16 +191,17 @@ Public Class AlarmTests
                 p.Minimise()
                 Program.WaitFor(Function() seen IsNot Nothing)
                 Assert.Equal(If(alarmOn, "True False", "False True"), seen)
-                Threading.Thread.Sleep(500)
+                Program.WaitFor(Function() Not p.Shown())
                 p.Run(Sub()
                           With App.Forms.Alarm
+                              If c.Way = "Open" Then .OpenToolStripMenuItem.PerformClick() : Return
                               Dim icon = If(alarmOn, .trayIcon, .trayIcon2)
                               Program.Raise(icon, "OnDoubleClick", EventArgs.Empty)
                               Program.Raise(icon, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
-                              Assert.Equal("True False", $"{ .trayIcon.Visible} { .trayIcon2.Visible}")
                           End With
                       End Sub)
-                Program.WaitFor(Function() p.Run(Function() App.Forms.Alarm.WindowState = FormWindowState.Normal))
+                If c.Way <> "Open" Then Assert.Equal("True False", p.Run(Function() $"{App.Forms.Alarm.trayIcon.Visible} {App.Forms.Alarm.trayIcon2.Visible}"))
+                Program.WaitFor(Function() p.Shown())
             Next
         End Using
     End Sub

@@ -33,12 +33,24 @@ Friend Class Program
         main.EndInvoke(main.BeginInvoke(a))
     End Sub
 
-    ''' <summary>Minimises the main window. Under Mono, a window minimised while the window manager is still
-    ''' taking it on can come back at once, with Load raised again.</summary>
+    ''' <summary>Minimises the main window through the window manager, as its title bar's button does. Under
+    ''' Mono, a window minimised while the window manager is still taking it on can come back at once, with
+    ''' Load raised again.</summary>
     Public Sub Minimise()
         Threading.Thread.Sleep(1000)
-        Run(Sub() main.WindowState = FormWindowState.Minimized)
+        X("xdotool", "search --name ^DaltaTra$ windowminimize")
     End Sub
+
+    ''' <summary>True while the X server shows the main window: under Mono, WindowState reads Normal
+    ''' for a window minimised to the tray.</summary>
+    Public Function Shown() As Boolean
+        Return X("xwininfo", $"-id {Run(Function() main.Handle)}").Contains("IsViewable")
+    End Function
+
+    Private Shared Function X(tool As String, arguments As String) As String
+        Dim p = Process.Start(New ProcessStartInfo(tool, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return p.StandardOutput.ReadToEnd()
+    End Function
 
     ''' <summary>Runs a on the program's thread without waiting: for what opens a modal dialog.</summary>
     Public Sub Post(a As Action)
