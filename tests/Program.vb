@@ -38,16 +38,16 @@ Friend Class Program
     ''' Load raised again.</summary>
     Public Sub Minimise()
         Threading.Thread.Sleep(1000)
-        X("xdotool", "search --name ^DaltaTra$ windowminimize")
+        RunTool("xdotool", "search --name ^DaltaTra$ windowminimize")
     End Sub
 
     ''' <summary>True while the X server shows the main window: under Mono, WindowState reads Normal
     ''' for a window minimised to the tray.</summary>
     Public Function Shown() As Boolean
-        Return X("xwininfo", $"-id {Run(Function() main.Handle)}").Contains("IsViewable")
+        Return RunTool("xwininfo", $"-id {Run(Function() main.Handle)}").Contains("IsViewable")
     End Function
 
-    Private Shared Function X(tool As String, arguments As String) As String
+    Private Shared Function RunTool(tool As String, arguments As String) As String
         Dim p = Process.Start(New ProcessStartInfo(tool, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Return p.StandardOutput.ReadToEnd()
     End Function
