@@ -18,6 +18,7 @@ Public Class Alarm
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
         Application.Exit() 'Kills program
 
     End Sub
@@ -47,8 +48,8 @@ Public Class Alarm
     ''' Hides both tray icons first so neither stays in the tray after the program ends. Each
     ''' setting saved here must stay paired with its load in Alarm_Load. It runs on FormClosing,
     ''' which every way out raises: under Mono, Application.Exit raises no FormClosed, and it skips
-    ''' this form while minimised (the ShowInTaskbar change drops it from Application.OpenForms), so
-    ''' the ways out open while it is minimised close this form first.
+    ''' this form once it has been minimised (the ShowInTaskbar change drops it from
+    ''' Application.OpenForms, also once it is back), so the ways out close this form first.
     ''' </summary>
     Private Sub Alarm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Hides the tray icon showing
@@ -98,6 +99,10 @@ Public Class Alarm
         ' designer's background image.
         DefaultToolStripMenuItem.Checked = True
 
+        ' Off Alarm starts hidden. Shown once here, it gets its window while this form is first
+        ' created: under Mono, shown first after a trip to the tray, it would get none.
+        btnOff.Show()
+        btnOff.Hide()
 
     End Sub
 

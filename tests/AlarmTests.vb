@@ -174,7 +174,7 @@ Public Class AlarmTests
     End Sub
 
     ''' <summary>Minimised, the window leaves the taskbar for the tray icon of the alarm's state; a
-    ''' double-click on that icon, or the tray menu's Open, shows it again.</summary>
+    ''' double-click on that icon, or the tray menu's Open, shows it again, and Set Alarm there shows Off Alarm.</summary>
     <Fact>
     Public Sub Minimise_LeavesTheTrayIconOfTheAlarmsState_DoubleClickOrOpenRestores()
         Using p As New Program()
@@ -188,6 +188,7 @@ Public Class AlarmTests
                               AddHandler .SizeChanged, Sub() If seen Is Nothing AndAlso Not .ShowInTaskbar Then seen = $"{ .trayIcon.Visible} { .trayIcon2.Visible}"
                           End With
                       End Sub)
+                If alarmOn Then Program.WaitFor(Function() p.Shown(p.Run(Function() App.Forms.Alarm.btnOff)))
                 p.Minimise()
                 Program.WaitFor(Function() seen IsNot Nothing)
                 Assert.Equal(If(alarmOn, "True False", "False True"), seen)

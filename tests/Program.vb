@@ -41,10 +41,12 @@ Friend Class Program
         RunTool("xdotool", "search --name ^DaltaTra$ windowminimize")
     End Sub
 
-    ''' <summary>True while the X server shows the main window: under Mono, WindowState reads Normal
-    ''' for a window minimised to the tray.</summary>
-    Public Function Shown() As Boolean
-        Return RunTool("xwininfo", $"-id {Run(Function() main.Handle)}").Contains("IsViewable")
+    ''' <summary>True while the X server shows the main window, or that control of it: under Mono,
+    ''' WindowState reads Normal for a window minimised to the tray.</summary>
+    Public Function Shown(Optional control As Control = Nothing) As Boolean
+        control = If(control, main)
+        Return Run(Function() control.IsHandleCreated) AndAlso
+            RunTool("xwininfo", $"-id {Run(Function() control.Handle)}").Contains("IsViewable")
     End Function
 
     Private Shared Function RunTool(tool As String, arguments As String) As String

@@ -10,9 +10,10 @@ Public Class StartTests
     End Sub
 
     ''' <summary>Jobs 14 then 1: what the program saves on its way out, the next start restores; the last
-    ''' two ways out are taken while the window is minimised to the tray.</summary>
+    ''' three ways out are taken after the window was minimised to the tray, the first of them once it is back.</summary>
     <Theory>
     <InlineData("File, Exit")>
+    <InlineData("File, Exit after the tray")>
     <InlineData("title bar")>
     <InlineData("tray Exit")>
     <InlineData("alert Close")>
@@ -29,16 +30,21 @@ Public Class StartTests
                           .rdWav.Checked = True : .OpenFileDialog.FileName = file : .lblFilename.Text = file
                       End With
                   End Sub)
-            If wayOut = "tray Exit" OrElse wayOut = "alert Close" Then
+            If wayOut <> "File, Exit" AndAlso wayOut <> "title bar" Then
                 Dim hidden = False
                 p.Run(Sub() AddHandler App.Forms.Alarm.SizeChanged, Sub() hidden = Not App.Forms.Alarm.ShowInTaskbar)
                 p.Minimise()
                 Program.WaitFor(Function() hidden)
             End If
+            If wayOut = "File, Exit after the tray" Then
+                Program.WaitFor(Function() Not p.Shown())
+                p.Run(Sub() App.Forms.Alarm.OpenToolStripMenuItem.PerformClick())
+                Program.WaitFor(Function() p.Shown())
+            End If
             p.Run(Sub()
                       With App.Forms.Alarm
                           Select Case wayOut
-                              Case "File, Exit" : .ExitToolStripMenuItem.PerformClick()
+                              Case "File, Exit", "File, Exit after the tray" : .ExitToolStripMenuItem.PerformClick()
                               Case "title bar" : .Close()
                               Case "tray Exit" : .ExitToolStripMenuItem1.PerformClick()
                               Case "alert Close"
