@@ -13,6 +13,7 @@ Friend Class Program
     Private Const Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
     Private ReadOnly thread As Threading.Thread
     Private ReadOnly main As Form
+    Private ReadOnly invoker As New Control()
     Private ReadOnly pending As New Stack(Of IAsyncResult)
 
     Public Sub New()
@@ -21,24 +22,33 @@ Friend Class Program
         thread.Start()
         main = WaitFor(Function() OpenForm("Alarm"))
         WaitFor(Function() main.IsHandleCreated AndAlso main.Visible)
+        main.EndInvoke(main.BeginInvoke(New Action(AddressOf invoker.CreateControl)))
     End Sub
 
     ''' <summary>Runs f on the program's thread and returns its result (Mono's Invoke on a form runs
-    ''' it on the calling thread).</summary>
+    ''' it on the calling thread), through a control of the tests' own: Mono recreates the main form's
+    ''' window when it goes to the tray, and meanwhile refuses to invoke on it.</summary>
     Public Function Run(Of T)(f As Func(Of T)) As T
-        Return CType(main.EndInvoke(main.BeginInvoke(f)), T)
+        Return CType(invoker.EndInvoke(invoker.BeginInvoke(f)), T)
     End Function
 
     Public Sub Run(a As Action)
-        main.EndInvoke(main.BeginInvoke(a))
+        invoker.EndInvoke(invoker.BeginInvoke(a))
     End Sub
 
-    ''' <summary>Minimises the main window through the window manager, as its title bar's button does. Under
-    ''' Mono, a window minimised while the window manager is still taking it on can come back at once, with
-    ''' Load raised again.</summary>
-    Public Sub Minimise()
-        Threading.Thread.Sleep(1000)
-        RunTool("xdotool", "search --name ^DaltaTra$ windowminimize")
+    ''' <summary>Minimises the main window through the window manager, as its title bar's button does, and
+    ''' again while it is still shown a moment later: under Mono, above all on a busy machine, a minimised
+    ''' window can come straight back, with Load raised again. Before each further try, again runs on the
+    ''' program's thread.</summary>
+    Public Sub Minimise(Optional again As Action = Nothing)
+        For tries = 1 To 4
+            If tries > 1 AndAlso again IsNot Nothing Then Run(again)
+            Threading.Thread.Sleep(1000)
+            RunTool("xdotool", "search --name ^DaltaTra$ windowminimize")
+            Threading.Thread.Sleep(2000)
+            If Not Shown() Then Return
+        Next
+        Throw New TimeoutException("the window does not stay in the tray")
     End Sub
 
     ''' <summary>True while the X server shows the main window, or that control of it: under Mono,
@@ -56,7 +66,7 @@ Friend Class Program
 
     ''' <summary>Runs a on the program's thread without waiting: for what opens a modal dialog.</summary>
     Public Sub Post(a As Action)
-        pending.Push(main.BeginInvoke(a))
+        pending.Push(invoker.BeginInvoke(a))
     End Sub
 
     ''' <summary>Waits for the open form of that name or title, clicks its button with that text, waits
@@ -70,7 +80,7 @@ Friend Class Program
                             FindAll(f).OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
                             Return If(message Is Nothing, f.Text, CStr(message.GetValue(f)))
                         End Function)
-        main.EndInvoke(pending.Pop())
+        invoker.EndInvoke(pending.Pop())
         Return shown
     End Function
 
@@ -121,6 +131,8 @@ Friend Class Program
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' Under Mono, Application.Exit posted while a dialog's loop is still ending can leave the program running.
+        For Each r In pending : r.AsyncWaitHandle.WaitOne(10000) : Next
         If Not thread.Join(0) Then Post(Sub() Application.Exit())
         thread.Join(10000)
     End Sub

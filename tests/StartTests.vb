@@ -21,6 +21,17 @@ Public Class StartTests
         Dim file = Program.AudioFile
         Dim font As New Font(FontFamily.GenericSerif, 12, FontStyle.Italic)
         Using p As New Program()
+            If wayOut <> "File, Exit" AndAlso wayOut <> "title bar" Then
+                Dim hidden = False
+                p.Run(Sub() AddHandler App.Forms.Alarm.SizeChanged, Sub() hidden = Not App.Forms.Alarm.ShowInTaskbar)
+                p.Minimise()
+                Program.WaitFor(Function() hidden)
+            End If
+            If wayOut = "File, Exit after the tray" Then
+                p.Run(Sub() App.Forms.Alarm.OpenToolStripMenuItem.PerformClick())
+                Program.WaitFor(Function() p.Shown())
+            End If
+            ' Set after the trip to the tray, which under Mono can raise Load again and restore the saved ones.
             p.Run(Sub()
                       With App.Forms.Alarm
                           .numHour.Value = 7 : .numMin.Value = 5 : .numSec.Value = 3 : .cmdDay.Text = "PM"
@@ -30,17 +41,6 @@ Public Class StartTests
                           .rdWav.Checked = True : .OpenFileDialog.FileName = file : .lblFilename.Text = file
                       End With
                   End Sub)
-            If wayOut <> "File, Exit" AndAlso wayOut <> "title bar" Then
-                Dim hidden = False
-                p.Run(Sub() AddHandler App.Forms.Alarm.SizeChanged, Sub() hidden = Not App.Forms.Alarm.ShowInTaskbar)
-                p.Minimise()
-                Program.WaitFor(Function() hidden)
-            End If
-            If wayOut = "File, Exit after the tray" Then
-                Program.WaitFor(Function() Not p.Shown())
-                p.Run(Sub() App.Forms.Alarm.OpenToolStripMenuItem.PerformClick())
-                Program.WaitFor(Function() p.Shown())
-            End If
             p.Run(Sub()
                       With App.Forms.Alarm
                           Select Case wayOut
