@@ -9,6 +9,10 @@ Public Class Alarm
     Private day As String
     Private alarmtime As Date
     Private alarm As Boolean
+    ''' <summary>
+    ''' The time of the previous tick, so that Timer_Tick can compare each second since then.
+    ''' </summary>
+    Private ticked As Date = Now
     Private background As Bitmap
 
     Private Sub QuitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click
@@ -110,13 +114,22 @@ Public Class Alarm
         TimeBox.Text = TimeOfDay
         'Constantly displays the time of the day.
 
-        If alarm = True And lblState.Text = "Alarm on : [" & TimeOfDay & "]" Then
-            ' The label text doubles as the stored alarm time. Each tick compares it verbatim with
-            ' "Alarm on : [" plus the current TimeOfDay as a string, so changing the label format
-            ' in btnSet or the quick-wake items changes whether this ever matches. Seconds are
-            ' part of the string, so a match holds for only one tick.
-            Notify.Show() 'Notify form shown.
-        End If
+        ' A late tick can skip a second, so each second since the previous tick is compared.
+        Dim second As Date = Now
+        Dim previous As Date = ticked
+        ticked = second
+        Do While second > previous
+            If alarm = True And (lblState.Text = "Alarm on : [" & second.ToLongTimeString & "]" Or lblState.Text = "Alarm on : [" & second.ToString("h:mm:ss tt", Globalization.CultureInfo.InvariantCulture) & "]") Then
+                ' The label text doubles as the stored alarm time. Each tick compares it verbatim with
+                ' "Alarm on : [" plus the second as a string, in the culture's long time (quick-wake
+                ' items, Snooze) and in btnSet's h:mm:ss AM/PM, so changing the label format in btnSet
+                ' or the quick-wake items changes whether this ever matches. Seconds are part of the
+                ' string, so a match holds for only one second.
+                Notify.Show() 'Notify form shown.
+                Exit Do
+            End If
+            second = second.AddSeconds(-1)
+        Loop
 
     End Sub
 

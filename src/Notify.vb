@@ -20,7 +20,8 @@ Public Class Notify
         End If
 
         If Preferences.rdWav.Checked And Preferences.chkRepeat.Checked Then
-            Preferences.MediaPlayer.URL = Preferences.OpenFileDialog.FileName
+            ' Loop mode plays the file again each time it ends, until Notify_FormClosed ends it.
+            Preferences.MediaPlayer.settings.setMode("loop", True)
         End If
     End Sub
 
@@ -51,9 +52,12 @@ Public Class Notify
     End Sub
 
     ''' <summary>
-    ''' Runs on every close, including the title-bar button, so the chosen audio file stops too.
+    ''' Runs on every close, including the title-bar button, so the built-in sound and the chosen
+    ''' audio file stop too, and the file's loop mode ends.
     ''' </summary>
     Private Sub Notify_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        My.Computer.Audio.Stop()
         Preferences.MediaPlayer.close()
+        Preferences.MediaPlayer.settings.setMode("loop", False)
     End Sub
 End Class

@@ -81,8 +81,8 @@ Public Class Preferences
 
     Private Sub txtMessage_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtMessage.MouseClick
 
-        ' Every click empties the box, not only when it holds the starting text.
-        txtMessage.Clear()
+        ' A click empties the box only while it holds the starting text, so a typed message stays.
+        If txtMessage.Text = "Type your message here.." Then txtMessage.Clear()
 
     End Sub
 
@@ -109,6 +109,8 @@ Public Class Preferences
 
         End If
 
+        ' Stops the built-in sound too, which Repeat loops.
+        My.Computer.Audio.Stop()
         MediaPlayer.close()
 
     End Sub

@@ -85,52 +85,74 @@ Public Class AlarmTests
     End Sub
 
     ''' <summary>Jobs 5 and 7: the alert opens at the armed second with the Preferences message and the
-    ''' built-in sound; its Close closes it and leaves the program running.</summary>
-    <Fact>
-    Public Sub Alarm_GoesOffAtTheArmedSecond_CloseLeavesTheProgramRunning()
-        Using p As New Program()
-            Dim font As New Font(FontFamily.GenericMonospace, 14)
-            p.Run(Sub()
-                      With App.Forms.Preferences
-                          .txtMessage.Text = "Wake up" : .txtMessage.Font = font : .txtMessage.ForeColor = Color.Lime : .rdAlarm.Checked = True
-                      End With
-                      App.Forms.Alarm.CloseAfterAlarmToolStripMenuItem.Checked = False
-                      Dim at = Now.AddSeconds(1)
-                      SetAlarm(If(at.Hour Mod 12 = 0, 12, at.Hour Mod 12), at.Minute, at.Second, If(at.Hour < 12, "AM", "PM"))
-                      ' Mono's timer can skip a second: the test ticks once the armed second has begun.
-                      Program.WaitFor(Function() Now.Second = at.Second)
-                      Program.Raise(App.Forms.Alarm.Timer, "OnTick", EventArgs.Empty)
-                  End Sub)
-            Dim notify = CType(Program.WaitFor(Function() Program.OpenForm("Notify"), 4), DaltaTra.Notify)
-            p.Run(Sub()
-                      Assert.Same(notify, App.Forms.Notify)
-                      Assert.Equal("Wake up", notify.Label1.Text)
-                      Assert.Equal(font.Size, notify.Label1.Font.Size)
-                      Assert.Equal(Color.Lime, notify.Label1.ForeColor)
-                      notify.btnClose.PerformClick()
-                  End Sub)
-            Assert.False(p.Run(Function() notify.Visible))
-            Assert.True(p.Run(Function() App.Forms.Alarm.Visible))
-        End Using
+    ''' built-in sound, also on a tick a second late and with a 24-hour culture; its Close, or the title
+    ''' bar's, stops the sound, closes it and leaves the program running.</summary>
+    <Theory>
+    <InlineData("en-US", 0, "Close")>
+    <InlineData("en-US", 1, "title bar")>
+    <InlineData("en-GB", 0, "Close")>
+    Public Sub Alarm_GoesOffAtTheArmedSecond_CloseLeavesTheProgramRunning(culture As String, late As Integer, way As String)
+        ' A machine in that culture: the program's thread starts in it, and so does the test's, whose culture goes with the code it runs there.
+        Dim was = (Globalization.CultureInfo.DefaultThreadCurrentCulture, Globalization.CultureInfo.CurrentCulture)
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo(culture)
+        Globalization.CultureInfo.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+        Try
+            Using p As New Program()
+                Dim font As New Font(FontFamily.GenericMonospace, 14)
+                p.Run(Sub()
+                          With App.Forms.Preferences
+                              .txtMessage.Text = "Wake up" : .txtMessage.Font = font : .txtMessage.ForeColor = Color.Lime : .rdAlarm.Checked = True
+                          End With
+                          App.Forms.Alarm.CloseAfterAlarmToolStripMenuItem.Checked = False
+                          Dim at = Now.AddSeconds(1)
+                          SetAlarm(If(at.Hour Mod 12 = 0, 12, at.Hour Mod 12), at.Minute, at.Second, If(at.Hour < 12, "AM", "PM"))
+                          ' The test ticks once the armed second, or the one after it, has begun.
+                          Program.WaitFor(Function() Now.Second = at.AddSeconds(late).Second)
+                          Program.Raise(App.Forms.Alarm.Timer, "OnTick", EventArgs.Empty)
+                      End Sub)
+                Dim notify = CType(Program.WaitFor(Function() Program.OpenForm("Notify"), 4), DaltaTra.Notify)
+                p.Run(Sub()
+                          Assert.Same(notify, App.Forms.Notify)
+                          Assert.Equal("Wake up", notify.Label1.Text)
+                          Assert.Equal(font.Size, notify.Label1.Font.Size)
+                          Assert.Equal(Color.Lime, notify.Label1.ForeColor)
+                          Assert.True(Program.Sounding())
+                          If way = "Close" Then notify.btnClose.PerformClick() Else notify.Close()
+                          Assert.False(Program.Sounding())
+                      End Sub)
+                Assert.False(p.Run(Function() notify.Visible))
+                Assert.True(p.Run(Function() App.Forms.Alarm.Visible))
+            End Using
+        Finally
+            Globalization.CultureInfo.DefaultThreadCurrentCulture = was.Item1 : Globalization.CultureInfo.CurrentCulture = was.Item2
+        End Try
     End Sub
 
-    ''' <summary>Jobs 5 and 6: the alert plays the chosen audio file; Snooze re-arms at now plus the snooze
-    ''' minutes, stops the sound and closes the alert.</summary>
+    ''' <summary>Jobs 5 and 6: the alert plays the chosen audio file, with Repeat in a loop; Snooze re-arms at
+    ''' now plus the snooze minutes, stops the sound, ends the loop and closes the alert.</summary>
     <Fact>
     Public Sub Alert_PlaysTheAudioFile_SnoozeReArmsStopsAndCloses()
-        Using p As New Program()
-            p.Run(Sub()
-                      With App.Forms.Preferences
-                          .rdWav.Checked = True : .OpenFileDialog.FileName = Program.AudioFile
-                      End With
-                      App.Forms.Notify.Show()
-                      Assert.Equal(Program.AudioFile, App.Forms.Preferences.MediaPlayer.URL)
-                      Dim before = TimeOfDay
-                      App.Forms.Notify.btnSnooze.PerformClick()
-                      Program.AssertArmedIn(5, before)
-                      Assert.Equal("", App.Forms.Preferences.MediaPlayer.URL)
-                      Assert.Null(Program.OpenForm("Notify"))
-                  End Sub)
+        Using p As New Program(), said As New IO.StringWriter()
+            Dim out = Console.Out
+            Console.SetOut(said)
+            Try
+                p.Run(Sub()
+                          With App.Forms.Preferences
+                              .rdWav.Checked = True : .OpenFileDialog.FileName = Program.AudioFile : .chkRepeat.Checked = True
+                          End With
+                          App.Forms.Notify.Show()
+                          Assert.Equal(Program.AudioFile, App.Forms.Preferences.MediaPlayer.URL)
+                          Assert.EndsWith("MediaPlayer: loop on" & vbLf, said.ToString())
+                          Dim before = TimeOfDay
+                          App.Forms.Notify.btnSnooze.PerformClick()
+                          Program.AssertArmedIn(5, before)
+                          Assert.Equal("", App.Forms.Preferences.MediaPlayer.URL)
+                          Assert.EndsWith("MediaPlayer: loop off" & vbLf, said.ToString())
+                          Assert.Null(Program.OpenForm("Notify"))
+                      End Sub)
+            Finally
+                Console.SetOut(out)
+            End Try
         End Using
     End Sub
 

@@ -35,13 +35,18 @@ Public Class PreferencesTests
         End Using
     End Sub
 
-    ''' <summary>OK, or the title bar's close, with "Audio file" and no file chosen.</summary>
+    ''' <summary>OK, or the title bar's close, with "Audio file" and no file chosen, after Repeat looped the
+    ''' alarm sound.</summary>
     <Theory>
     <InlineData("OK")>
     <InlineData("title bar")>
-    Public Sub AudioFile_NotChosen_PlaySaysSo_AndClosingFallsBackToTheAlarmSound(way As String)
+    Public Sub AudioFile_NotChosen_PlaySaysSo_AndClosingFallsBackToTheAlarmSound_AndStopsItsRepeat(way As String)
         Using p = OpenPreferences()
-            p.Run(Sub() App.Forms.Preferences.rdWav.Checked = True)
+            p.Run(Sub()
+                      App.Forms.Preferences.chkRepeat.Checked = True
+                      Assert.True(Program.Sounding())
+                      App.Forms.Preferences.rdWav.Checked = True
+                  End Sub)
             p.Post(Sub() App.Forms.Preferences.btnPlay.PerformClick())
             Assert.Equal("Please select an audio file before playing", p.Answer("Error", "OK"))
             Assert.Equal("", p.Run(Function() App.Forms.Preferences.MediaPlayer.URL))
@@ -49,18 +54,20 @@ Public Class PreferencesTests
             Assert.Equal("Please select an audio file", p.Answer("Error", "OK"))
             Assert.True(p.Run(Function() App.Forms.Preferences.rdAlarm.Checked))
             Program.WaitFor(Function() Not p.Run(Function() App.Forms.Preferences.Visible))
+            Assert.False(p.Run(Function() Program.Sounding()))
         End Using
     End Sub
 
     <Fact>
-    Public Sub Message_AClickEmptiesIt_FontSetsFontAndColour_ResetEmptiesIt()
+    Public Sub Message_AClickEmptiesTheStartingTextOnly_FontSetsFontAndColour_ResetEmptiesIt()
         Using p = OpenPreferences()
             p.Run(Sub()
                       With App.Forms.Preferences
-                          .txtMessage.Text = "Wake up"
-                          Program.Raise(.txtMessage, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                          Assert.Equal("", .txtMessage.Text)
-                          .txtMessage.Text = "Wake up"
+                          For Each typed In {"Type your message here..", "Wake up"}
+                              .txtMessage.Text = typed
+                              Program.Raise(.txtMessage, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                              Assert.Equal(If(typed = "Wake up", typed, ""), .txtMessage.Text)
+                          Next
                           .btnReset.PerformClick()
                           Assert.Equal("", .txtMessage.Text)
                           .FontDialog.Color = Color.Red

@@ -104,6 +104,13 @@ Friend Class Program
         target.GetType().GetMethod(onEvent, Flags, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
     End Sub
 
+    ''' <summary>True while My.Computer.Audio's player, Mono's SoundPlayer, has not been stopped. For the program's
+    ''' thread, whose My.Computer the program uses.</summary>
+    Public Shared Function Sounding() As Boolean
+        Dim player = GetType(Microsoft.VisualBasic.Devices.Audio).GetField("m_Player", Flags).GetValue(App.Computer.Audio)
+        Return Not CBool(player.GetType().GetField("stopped", Flags).GetValue(player))
+    End Function
+
     ''' <summary>Asserts that the alarm's label arms it at the time of day plus those minutes, counted from
     ''' a time between before and now.</summary>
     Public Shared Sub AssertArmedIn(minutes As Integer, before As Date)

@@ -25,6 +25,9 @@ Public Class AxWindowsMediaPlayer
         End Set
     End Property
 
+    ''' <summary>The player's settings: its play modes.</summary>
+    Public ReadOnly Property settings As New Settings()
+
     ''' <summary>Stops playing and forgets the file.</summary>
     Public Sub close()
         If file <> "" Then Console.WriteLine("MediaPlayer: stopped " & file)
@@ -35,5 +38,17 @@ Public Class AxWindowsMediaPlayer
     End Sub
 
     Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+    End Sub
+End Class
+
+''' <summary>
+''' Stand-in for the player's settings (WMPLib.IWMPSettings). It keeps the play modes that are on,
+''' such as "loop", and writes a line to standard output when one is turned on or off.
+''' </summary>
+Public Class Settings
+    Private ReadOnly modes As New HashSet(Of String)
+
+    Public Sub setMode(mode As String, value As Boolean)
+        If If(value, modes.Add(mode), modes.Remove(mode)) Then Console.WriteLine("MediaPlayer: " & mode & If(value, " on", " off"))
     End Sub
 End Class
