@@ -41,7 +41,7 @@ Friend Class Program
     ''' window can come straight back, with Load raised again. Before each further try, again runs on the
     ''' program's thread.</summary>
     Public Sub Minimise(Optional again As Action = Nothing)
-        For tries = 1 To 4
+        For tries = 1 To 8
             If tries > 1 AndAlso again IsNot Nothing Then Run(again)
             Threading.Thread.Sleep(1000)
             RunTool("xdotool", "search --name ^DaltaTra$ windowminimize")
