@@ -42,9 +42,9 @@ Partial Class Alarm
         Me.PreferencesToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.EasyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.WakeUpIn5MinsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.WakeUpIn5MinsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.WakeUpIn5MinsToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.WakeUpIn5MinsToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.WakeUpIn10MinsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.WakeUpIn15MinsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.WakeUpIn20MinsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.trayIcon = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.taskbarStrip = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.OpenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -175,7 +175,7 @@ Partial Class Alarm
         '
         'EasyToolStripMenuItem
         '
-        Me.EasyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.WakeUpIn5MinsToolStripMenuItem, Me.WakeUpIn5MinsToolStripMenuItem1, Me.WakeUpIn5MinsToolStripMenuItem2, Me.WakeUpIn5MinsToolStripMenuItem3})
+        Me.EasyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.WakeUpIn5MinsToolStripMenuItem, Me.WakeUpIn10MinsToolStripMenuItem, Me.WakeUpIn15MinsToolStripMenuItem, Me.WakeUpIn20MinsToolStripMenuItem})
         Me.EasyToolStripMenuItem.Name = "EasyToolStripMenuItem"
         Me.EasyToolStripMenuItem.Size = New System.Drawing.Size(42, 20)
         Me.EasyToolStripMenuItem.Text = "Easy"
@@ -186,23 +186,23 @@ Partial Class Alarm
         Me.WakeUpIn5MinsToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
         Me.WakeUpIn5MinsToolStripMenuItem.Text = "Wake up in 5 mins"
         '
-        'WakeUpIn5MinsToolStripMenuItem1
+        'WakeUpIn10MinsToolStripMenuItem
         '
-        Me.WakeUpIn5MinsToolStripMenuItem1.Name = "WakeUpIn5MinsToolStripMenuItem1"
-        Me.WakeUpIn5MinsToolStripMenuItem1.Size = New System.Drawing.Size(177, 22)
-        Me.WakeUpIn5MinsToolStripMenuItem1.Text = "Wake up in 10 mins"
+        Me.WakeUpIn10MinsToolStripMenuItem.Name = "WakeUpIn10MinsToolStripMenuItem"
+        Me.WakeUpIn10MinsToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.WakeUpIn10MinsToolStripMenuItem.Text = "Wake up in 10 mins"
         '
-        'WakeUpIn5MinsToolStripMenuItem2
+        'WakeUpIn15MinsToolStripMenuItem
         '
-        Me.WakeUpIn5MinsToolStripMenuItem2.Name = "WakeUpIn5MinsToolStripMenuItem2"
-        Me.WakeUpIn5MinsToolStripMenuItem2.Size = New System.Drawing.Size(177, 22)
-        Me.WakeUpIn5MinsToolStripMenuItem2.Text = "Wake up in 15 mins"
+        Me.WakeUpIn15MinsToolStripMenuItem.Name = "WakeUpIn15MinsToolStripMenuItem"
+        Me.WakeUpIn15MinsToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.WakeUpIn15MinsToolStripMenuItem.Text = "Wake up in 15 mins"
         '
-        'WakeUpIn5MinsToolStripMenuItem3
+        'WakeUpIn20MinsToolStripMenuItem
         '
-        Me.WakeUpIn5MinsToolStripMenuItem3.Name = "WakeUpIn5MinsToolStripMenuItem3"
-        Me.WakeUpIn5MinsToolStripMenuItem3.Size = New System.Drawing.Size(177, 22)
-        Me.WakeUpIn5MinsToolStripMenuItem3.Text = "Wake up in 20 mins"
+        Me.WakeUpIn20MinsToolStripMenuItem.Name = "WakeUpIn20MinsToolStripMenuItem"
+        Me.WakeUpIn20MinsToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.WakeUpIn20MinsToolStripMenuItem.Text = "Wake up in 20 mins"
         '
         'trayIcon
         '
@@ -395,9 +395,9 @@ Partial Class Alarm
     Friend WithEvents CloseAfterAlarmToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EasyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WakeUpIn5MinsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents WakeUpIn5MinsToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents WakeUpIn5MinsToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents WakeUpIn5MinsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WakeUpIn15MinsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WakeUpIn20MinsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WakeUpIn10MinsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents PreferencesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem

@@ -314,21 +314,21 @@ Public Class Alarm
         lblState.Text = "Alarm on : [" & TimeOfDay.AddMinutes(5).ToLongTimeString & "]"
     End Sub
 
-    Private Sub WakeUpIn5MinsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WakeUpIn5MinsToolStripMenuItem1.Click
+    Private Sub WakeUpIn10MinsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WakeUpIn10MinsToolStripMenuItem.Click
         alarm = True
         btnSet.Hide()
         btnOff.Show()
         lblState.Text = "Alarm on : [" & TimeOfDay.AddMinutes(10).ToLongTimeString & "]"
     End Sub
 
-    Private Sub WakeUpIn5MinsToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WakeUpIn5MinsToolStripMenuItem2.Click
+    Private Sub WakeUpIn15MinsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WakeUpIn15MinsToolStripMenuItem.Click
         alarm = True
         btnSet.Hide()
         btnOff.Show()
         lblState.Text = "Alarm on : [" & TimeOfDay.AddMinutes(15).ToLongTimeString & "]"
     End Sub
 
-    Private Sub WakeUpIn5MinsToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WakeUpIn5MinsToolStripMenuItem3.Click
+    Private Sub WakeUpIn20MinsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WakeUpIn20MinsToolStripMenuItem.Click
         alarm = True
         btnSet.Hide()
         btnOff.Show()

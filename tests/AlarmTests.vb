@@ -71,7 +71,7 @@ Public Class AlarmTests
         Using p As New Program()
             p.Run(Sub()
                       With App.Forms.Alarm
-                          Dim items = { .WakeUpIn5MinsToolStripMenuItem, .WakeUpIn5MinsToolStripMenuItem1, .WakeUpIn5MinsToolStripMenuItem2, .WakeUpIn5MinsToolStripMenuItem3}
+                          Dim items = { .WakeUpIn5MinsToolStripMenuItem, .WakeUpIn10MinsToolStripMenuItem, .WakeUpIn15MinsToolStripMenuItem, .WakeUpIn20MinsToolStripMenuItem}
                           For i = 0 To 3
                               .btnOff.PerformClick()
                               Dim before = TimeOfDay
