@@ -26,9 +26,9 @@ Partial Class Alarm
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Alarm))
         Me.menuStrip = New System.Windows.Forms.MenuStrip
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.QuitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PreferencesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SkinToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DefaultToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.BlueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -73,7 +73,7 @@ Partial Class Alarm
         'menuStrip
         '
         Me.menuStrip.BackColor = System.Drawing.Color.LightGray
-        Me.menuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.PreferencesToolStripMenuItem, Me.EasyToolStripMenuItem})
+        Me.menuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.EasyToolStripMenuItem})
         Me.menuStrip.Location = New System.Drawing.Point(0, 0)
         Me.menuStrip.Name = "menuStrip"
         Me.menuStrip.Size = New System.Drawing.Size(209, 24)
@@ -82,16 +82,16 @@ Partial Class Alarm
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.QuitToolStripMenuItem, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem1, Me.ExitToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "File"
         '
-        'QuitToolStripMenuItem
+        'AboutToolStripMenuItem1
         '
-        Me.QuitToolStripMenuItem.Name = "QuitToolStripMenuItem"
-        Me.QuitToolStripMenuItem.Size = New System.Drawing.Size(133, 22)
-        Me.QuitToolStripMenuItem.Text = "About"
+        Me.AboutToolStripMenuItem1.Name = "AboutToolStripMenuItem1"
+        Me.AboutToolStripMenuItem1.Size = New System.Drawing.Size(133, 22)
+        Me.AboutToolStripMenuItem1.Text = "About"
         '
         'ExitToolStripMenuItem
         '
@@ -100,12 +100,12 @@ Partial Class Alarm
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(133, 22)
         Me.ExitToolStripMenuItem.Text = "Exit"
         '
-        'PreferencesToolStripMenuItem
+        'OptionsToolStripMenuItem
         '
-        Me.PreferencesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SkinToolStripMenuItem, Me.CloseAfterAlarmToolStripMenuItem, Me.ToolStripSeparator6, Me.PreferencesToolStripMenuItem1})
-        Me.PreferencesToolStripMenuItem.Name = "PreferencesToolStripMenuItem"
-        Me.PreferencesToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
-        Me.PreferencesToolStripMenuItem.Text = "Options"
+        Me.OptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SkinToolStripMenuItem, Me.CloseAfterAlarmToolStripMenuItem, Me.ToolStripSeparator6, Me.PreferencesToolStripMenuItem1})
+        Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
+        Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
+        Me.OptionsToolStripMenuItem.Text = "Options"
         '
         'SkinToolStripMenuItem
         '
@@ -390,8 +390,8 @@ Partial Class Alarm
     End Sub
     Friend WithEvents menuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents QuitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PreferencesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CloseAfterAlarmToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EasyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WakeUpIn5MinsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -15,8 +15,7 @@ Public Class Alarm
     Private ticked As Date = Now
     Private background As Bitmap
 
-    Private Sub QuitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click
-        ' This item's text is "About", so it opens About rather than quitting.
+    Private Sub AboutToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem1.Click
         About.Show()
         'This is on the menu strip
     End Sub

@@ -237,7 +237,7 @@ Public Class AlarmTests
     Public Sub About_OpensFromTheFileMenuAndTheTrayMenu()
         Using p As New Program()
             p.Run(Sub()
-                      For Each item In {App.Forms.Alarm.QuitToolStripMenuItem, App.Forms.Alarm.AboutToolStripMenuItem}
+                      For Each item In {App.Forms.Alarm.AboutToolStripMenuItem1, App.Forms.Alarm.AboutToolStripMenuItem}
                           item.PerformClick()
                           Dim about = Program.OpenForm("About")
                           Assert.True(about.Visible)
