@@ -54,7 +54,7 @@ Public Class Alarm
     ''' this form once it has been minimised (the ShowInTaskbar change drops it from
     ''' Application.OpenForms, also once it is back), so the ways out close this form first.
     ''' </summary>
-    Private Sub Alarm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Alarm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Hides the tray icon showing
         trayIcon.Visible = False
         trayIcon2.Visible = False
@@ -292,7 +292,7 @@ Public Class Alarm
         lblState.Text = "Alarm not activated..."
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDay.SelectedIndexChanged
+    Private Sub cmdDay_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDay.SelectedIndexChanged
         alarm = False
         btnSet.Show()
         btnOff.Hide()
