@@ -84,7 +84,7 @@ Public Class AlarmTests
         End Using
     End Sub
 
-    ''' <summary>Jobs 5 and 7: the alert opens at the armed second with the Preferences message and the
+    ''' <summary>The alert opens at the armed second with the Preferences message and the
     ''' built-in sound, also on a tick a second late and with a 24-hour culture; its Close, or the title
     ''' bar's, stops the sound, closes it and leaves the program running.</summary>
     <Theory>
@@ -128,7 +128,7 @@ Public Class AlarmTests
         End Try
     End Sub
 
-    ''' <summary>Jobs 5 and 6: the alert plays the chosen audio file, with Repeat in a loop; Snooze re-arms at
+    ''' <summary>The alert plays the chosen audio file, with Repeat in a loop; Snooze re-arms at
     ''' now plus the snooze minutes, stops the sound, ends the loop and closes the alert.</summary>
     <Fact>
     Public Sub Alert_PlaysTheAudioFile_SnoozeReArmsStopsAndCloses()

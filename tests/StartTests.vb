@@ -9,7 +9,7 @@ Public Class StartTests
         End Using
     End Sub
 
-    ''' <summary>Jobs 14 then 1: what the program saves on its way out, the next start restores; the last
+    ''' <summary>What the program saves on its way out, the next start restores; the last
     ''' three ways out are taken after the window was minimised to the tray, the first of them once it is back.</summary>
     <Theory>
     <InlineData("File, Exit")>
