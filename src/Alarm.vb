@@ -61,9 +61,11 @@ Public Class Alarm
 
 
         'Saves users settings for the next time they open the program
-        My.Settings.Hours = numHour.Value
-        My.Settings.Minutes = numMin.Value
-        My.Settings.Seconds = numSec.Value
+        ' Under Mono a typed number can leave Value at the earlier one, so the number that a box shows is
+        ' saved, held to its range as Value is; an emptied box saves its minimum, as Set Alarm fills it.
+        My.Settings.Hours = Math.Min(Math.Max(Val(numHour.Text), numHour.Minimum), numHour.Maximum)
+        My.Settings.Minutes = Math.Min(Math.Max(Val(numMin.Text), numMin.Minimum), numMin.Maximum)
+        My.Settings.Seconds = Math.Min(Math.Max(Val(numSec.Text), numSec.Minimum), numSec.Maximum)
         My.Settings.Day = cmdDay.Text
         My.Settings.Message = Preferences.txtMessage.Text
         My.Settings.Browse = Preferences.OpenFileDialog.FileName
@@ -212,12 +214,12 @@ Public Class Alarm
         ' Pads minutes and seconds below 10 with a leading zero; the hour is not padded. Example:
         ' 7, 5, 3, AM gives "Alarm on : [7:05:03 AM]", and 7, 12, 3, AM gives "Alarm on : [7:12:03
         ' AM]".
-        If numMin.Value <= 9 Or numSec.Value <= 9 Then 'This code makes sure nothing messes up on the label. Meaning it stays formatted.
+        If min <= 9 Or sec <= 9 Then 'This code makes sure nothing messes up on the label. Meaning it stays formatted.
             lblState.Text = "Alarm on : [" & hour & ":0" & min & ":0" & sec & " " & day & "]"
-            If numMin.Value <= 9 And numSec.Value > 9 Then
+            If min <= 9 And sec > 9 Then
                 lblState.Text = "Alarm on : [" & hour & ":0" & min & ":" & sec & " " & day & "]"
             End If
-            If numMin.Value > 9 And numSec.Value <= 9 Then
+            If min > 9 And sec <= 9 Then
                 lblState.Text = "Alarm on : [" & hour & ":" & min & ":0" & sec & " " & day & "]"
             End If
         Else : lblState.Text = "Alarm on : [" & hour & ":" & min & ":" & sec & " " & day & "]"

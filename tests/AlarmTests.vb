@@ -29,7 +29,7 @@ Public Class AlarmTests
     End Sub
 
     <Fact>
-    Public Sub SetAlarm_FillsEmptiedBoxesBeforeReadingTheTime()
+    Public Sub SetAlarm_FillsEmptiedBoxesBeforeReadingTheTime_AndReadsTheNumbersTheBoxesShow()
         Using p As New Program()
             p.Run(Sub()
                       With App.Forms.Alarm
@@ -37,6 +37,11 @@ Public Class AlarmTests
                           Program.Empty(.numHour) : Program.Empty(.numMin) : Program.Empty(.numSec)
                           .btnSet.PerformClick()
                           Assert.Equal("Alarm on : [1:00:00 AM]", .lblState.Text)
+                          ' Typed after the fill, 45 leaves Mono's Value at 0.
+                          .btnOff.PerformClick()
+                          .numSec.Controls.OfType(Of TextBox).Single().Text = "45"
+                          .btnSet.PerformClick()
+                          Assert.Equal("Alarm on : [1:00:45 AM]", .lblState.Text)
                       End With
                   End Sub)
         End Using

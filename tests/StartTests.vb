@@ -15,13 +15,14 @@ Public Class StartTests
     <InlineData("File, Exit")>
     <InlineData("File, Exit after the tray")>
     <InlineData("title bar")>
+    <InlineData("title bar, with a second typed after Set Alarm")>
     <InlineData("tray Exit")>
     <InlineData("alert Close")>
     Public Sub WayOut_SavesSettings_NextStartRestoresThem(wayOut As String)
         Dim file = Program.AudioFile
         Dim font As New Font(FontFamily.GenericSerif, 12, FontStyle.Italic)
         Using p As New Program()
-            If wayOut <> "File, Exit" AndAlso wayOut <> "title bar" Then
+            If wayOut <> "File, Exit" AndAlso Not wayOut.StartsWith("title bar") Then
                 Dim hidden = False
                 p.Run(Sub() AddHandler App.Forms.Alarm.SizeChanged, Sub() hidden = Not App.Forms.Alarm.ShowInTaskbar)
                 p.Minimise()
@@ -35,6 +36,12 @@ Public Class StartTests
             p.Run(Sub()
                       With App.Forms.Alarm
                           .numHour.Value = 7 : .numMin.Value = 5 : .numSec.Value = 3 : .cmdDay.Text = "PM"
+                          If wayOut.EndsWith("typed after Set Alarm") Then
+                              ' Set Alarm fills the emptied box with 0, and Mono's Value then stays 0 while 3 is typed;
+                              ' the minute box is left empty.
+                              Program.Empty(.numSec) : .btnSet.PerformClick() : .btnOff.PerformClick()
+                              .numSec.Controls.OfType(Of TextBox).Single().Text = "3" : Program.Empty(.numMin)
+                          End If
                       End With
                       With App.Forms.Preferences
                           .txtMessage.Text = wayOut : .txtMessage.ForeColor = Color.Red : .txtMessage.Font = font
@@ -45,7 +52,7 @@ Public Class StartTests
                       With App.Forms.Alarm
                           Select Case wayOut
                               Case "File, Exit", "File, Exit after the tray" : .ExitToolStripMenuItem.PerformClick()
-                              Case "title bar" : .Close()
+                              Case "title bar", "title bar, with a second typed after Set Alarm" : .Close()
                               Case "tray Exit" : .ExitToolStripMenuItem1.PerformClick()
                               Case "alert Close"
                                   .CloseAfterAlarmToolStripMenuItem.Checked = True
@@ -60,7 +67,7 @@ Public Class StartTests
         Using p As New Program()
             p.Run(Sub()
                       With App.Forms.Alarm
-                          Assert.Equal({"7", "5", "3", "PM"}, { .numHour.Text, .numMin.Text, .numSec.Text, .cmdDay.Text})
+                          Assert.Equal({"7", If(wayOut.EndsWith("typed after Set Alarm"), "0", "5"), "3", "PM"}, { .numHour.Text, .numMin.Text, .numSec.Text, .cmdDay.Text})
                       End With
                       With App.Forms.Preferences
                           Assert.Equal(wayOut, .txtMessage.Text)
