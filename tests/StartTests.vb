@@ -21,6 +21,7 @@ Public Class StartTests
     Public Sub WayOut_SavesSettings_NextStartRestoresThem(wayOut As String)
         Dim file = Program.AudioFile
         Dim font As New Font(FontFamily.GenericSerif, 12, FontStyle.Italic)
+        Dim typed = wayOut.EndsWith("typed after Set Alarm")
         Using p As New Program()
             If wayOut <> "File, Exit" AndAlso Not wayOut.StartsWith("title bar") Then
                 Dim hidden = False
@@ -36,7 +37,7 @@ Public Class StartTests
             p.Run(Sub()
                       With App.Forms.Alarm
                           .numHour.Value = 7 : .numMin.Value = 5 : .numSec.Value = 3 : .cmdDay.Text = "PM"
-                          If wayOut.EndsWith("typed after Set Alarm") Then
+                          If typed Then
                               ' Set Alarm fills the emptied box with 0, and Mono's Value then stays 0 while 3 is typed;
                               ' the minute box is left empty.
                               Program.Empty(.numSec) : .btnSet.PerformClick() : .btnOff.PerformClick()
@@ -67,7 +68,7 @@ Public Class StartTests
         Using p As New Program()
             p.Run(Sub()
                       With App.Forms.Alarm
-                          Assert.Equal({"7", If(wayOut.EndsWith("typed after Set Alarm"), "0", "5"), "3", "PM"}, { .numHour.Text, .numMin.Text, .numSec.Text, .cmdDay.Text})
+                          Assert.Equal({"7", If(typed, "0", "5"), "3", "PM"}, { .numHour.Text, .numMin.Text, .numSec.Text, .cmdDay.Text})
                       End With
                       With App.Forms.Preferences
                           Assert.Equal(wayOut, .txtMessage.Text)
